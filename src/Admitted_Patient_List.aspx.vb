@@ -11,6 +11,7 @@ Imports System.Web.Services
 
 Partial Public Class FrontDesk_Admitted_Patient_List
     Inherits System.Web.UI.Page
+    Implements IRequiresSessionState
 
     Dim _grenscript As New GenFunction
 
