@@ -636,6 +636,10 @@ Partial Public Class FrontDesk_Admitted_Patient_List
             Response.Output.Write(sw.ToString())
             Response.Flush()
             Response.End()
+        Catch ex As Threading.ThreadAbortException
+            ' Response.End ends the request with this exception, which Mono does not raise again
+            ' after a catch: without this the page would render after the grid.
+            Throw
         Catch ex As Exception
             _grenscript.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try

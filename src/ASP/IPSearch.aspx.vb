@@ -480,10 +480,11 @@ Namespace ASP
         Public Sub __DataBind__control10(ByVal sender As Object, ByVal e As EventArgs)
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             Dim Container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
-            ' DataItemIndex counts across the whole data source, not within the current page. With
-            ' PageSize 10, the first row of page 3 has DataItemIndex 20 and shows 21, so numbering
-            ' continues across pages instead of restarting at 1.
-            target.SetDataBoundString(0, Convert.ToString(Container.DataItemIndex + 1, CultureInfo.CurrentCulture))
+            ' The serial number is the row's place in the whole data source, not within the current
+            ' page: with PageSize 10 the first row of page 3 shows 21. Mono's GridView gives
+            ' DataItemIndex within the page, so the place is read from the row's table.
+            Dim rowView As DataRowView = CType(Container.DataItem, DataRowView)
+            target.SetDataBoundString(0, Convert.ToString(rowView.Row.Table.Rows.IndexOf(rowView.Row) + 1, CultureInfo.CurrentCulture))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -2011,9 +2012,10 @@ Namespace ASP
         Public Sub __DataBind__control115(ByVal sender As Object, ByVal e As EventArgs)
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             Dim Container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
-            ' Same rule as the main grid: DataItemIndex counts across all pages, so the serial
-            ' number on page 2's first row is 11.
-            target.SetDataBoundString(0, Convert.ToString(Container.DataItemIndex + 1, CultureInfo.CurrentCulture))
+            ' Same rule as the main grid: the serial number counts across all pages, so page 2's
+            ' first row shows 11.
+            Dim rowView As DataRowView = CType(Container.DataItem, DataRowView)
+            target.SetDataBoundString(0, Convert.ToString(rowView.Row.Table.Rows.IndexOf(rowView.Row) + 1, CultureInfo.CurrentCulture))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -2796,8 +2798,7 @@ Namespace ASP
             __ctrl.CellPadding = 4
             __ctrl.AllowPaging = True
             __ctrl.AutoGenerateColumns = False
-            ' Ten rows per page here too, the same as grdPatients, so DataItemIndex-based serial
-            ' numbers line up between the two grids.
+            ' Ten rows per page here too, the same as grdPatients, so the two grids page alike.
             __ctrl.PageSize = 10
             __ctrl.GridLines = GridLines.None
             __ctrl.Width = New Unit(100.0R, UnitType.Percentage)
