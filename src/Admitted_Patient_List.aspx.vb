@@ -23,7 +23,7 @@ Partial Public Class FrontDesk_Admitted_Patient_List
         'Purpose        : patient search based on the input parameters
         '--------------------------------------------------------------------------------------------
         _grenscript.RunScript(Me, "calender()", True)
-        If txtFrmVisit.Value = "" And txtAddress.Value = "" And txtMobileNumber.Value = "" And txtPatientName.Value = "" And txtPid.Value = "" And txtToVisit.Value = "" And cmbDoctor.Value = "" And cmbOrganization.Value = "" And cmbPatientType.Value = "" And cmbRegion.Value = "" And cmbSalutation.Value = "" And cmbSpeciality.Value = "" And chkPrPtId.Checked = False And CmbNs.Value = "" And ChkCurentIPList.Checked = False Then
+        If txtFrmVisit.Value = "" And txtAddress.Value = "" And txtMobileNumber.Value = "" And txtPatientName.Value = "" And txtPid.Value = "" And txtToVisit.Value = "" And cmbDoctor.Value = "" And cmbOrganization.Value = "" And cmbPatientType.Value = "" And cmbRegion.Value = "" And cmbSalutation.Value = "" And cmbSpeciality.Value = "" And chkPrPtId.Checked = False And CmbNs.Value = "" And ChkCurentIPList.Checked = False And cmbRefHospital.Value = "" And cmbRefDcotor.Value = "" Then
             If Not IsNothing(Request("CalFrom")) Then
                 If Request("CalFrom") = "Doctor" Then
                     DivPageHead.InnerText = "Doctor wise in-patient List"
