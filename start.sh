@@ -12,7 +12,6 @@ run=/tmp/ipsearch-$port
 
 stop() {
     [ -f "$run/nginx.pid" ] && kill "$(cat "$run/nginx.pid")" 2>/dev/null || true
-    [ -f "$run/fastcgi.pid" ] && pkill -P "$(cat "$run/fastcgi.pid")" 2>/dev/null || true
     [ -f "$run/fastcgi.pid" ] && kill "$(cat "$run/fastcgi.pid")" 2>/dev/null || true
     rm -f "$run/nginx.pid" "$run/fastcgi.pid"
 }
