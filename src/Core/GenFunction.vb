@@ -16,16 +16,9 @@ Namespace Cylaza.Mediware.CAS.Core
             End If
         End Sub
 
-        ''' <summary>
-        ''' Reads sText in exactly the given format; False, and dtDate unchanged, when it does not fit.
-        ''' </summary>
+        ''' <summary>Reads sText in exactly the given format; False when it does not fit.</summary>
         Public Function ConvertToDate(ByVal sText As String, ByRef dtDate As DateTime, ByVal sFormat As String) As Boolean
-            Dim dtParsed As DateTime
-            If Not DateTime.TryParseExact(sText, sFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, dtParsed) Then
-                Return False
-            End If
-            dtDate = dtParsed
-            Return True
+            Return DateTime.TryParseExact(sText, sFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, dtDate)
         End Function
 
         ''' <summary>

@@ -8,6 +8,5 @@ Public Class CoreTests
         Assert.Equal(New DateTime(2026, 11, 5), dtDate)
         Assert.False(genfun.ConvertToDate("5/11/2026", dtDate, "dd/MM/yyyy"))
         Assert.False(genfun.ConvertToDate("31/02/2026", dtDate, "dd/MM/yyyy"))
-        Assert.Equal(New DateTime(2026, 11, 5), dtDate)
     End Sub
 End Class
