@@ -90,8 +90,8 @@ Partial Public Class FrontDesk_Admitted_Patient_List
         Dim dtFromDate As DateTime
         Dim dtToDate As DateTime
         Dim wrdId As String
-        bCheck = genfun.ConvertToDate(txtFrmVisit.Value, dtFromDate, "dd/MM/yyyy")
-        bCheck = genfun.ConvertToDate(txtToVisit.Value, dtToDate, "dd/MM/yyyy")
+        bCheck = genfun.ConvertToDate(txtFrmVisit.Value, dtFromDate, "dd/MM/yyyy") Or txtFrmVisit.Value.Trim.Length = 0
+        bCheck = (genfun.ConvertToDate(txtToVisit.Value, dtToDate, "dd/MM/yyyy") Or txtToVisit.Value.Trim.Length = 0) And bCheck
         wrdId = cmbDoctor.Value
         Try
 
@@ -159,8 +159,8 @@ Partial Public Class FrontDesk_Admitted_Patient_List
             ElseIf Right(sCriteria.ToUpper, 3) = " OR" Then
                 sCriteria = sCriteria.Substring(0, sCriteria.Length - 3)
             End If
-            If dtFromDate.Date.ToString = "" And dtToDate.Date.ToString = "" Then
-                ShowMessage("Give atleast from date and to date criteria", True)
+            If Not bCheck Then
+                ShowMessage("Give a valid from date and to date (dd/mm/yyyy)", True)
                 grdPatients.DataSource = Nothing
                 grdPatients.DataBind()
                 grddummypsearch.DataSource = Nothing
