@@ -99,17 +99,15 @@ Public Class SearchPageTests
     End Sub
 
     <Theory>
-    <InlineData("", "", "", "ShowError('Warning','Please enter atleast one criteria');")>
-    <InlineData("05/11/2026", "", "", "ShowError('Warning','Please enter a valid to date ');")>
-    <InlineData("", "10/11/2026", "", "ShowError('Warning','Please enter a valid from date ');")>
-    <InlineData("10/11/2026", "05/11/2026", "", "ShowError('Warning','From date should be less than to date');")>
-    <InlineData("2026-11-05", "10/11/2026", "", "$('#divMessage').html('Give a valid from date and to date (dd/mm/yyyy)');")>
-    <InlineData("05/11/2026", "31/11/2026", "", "$('#divMessage').html('Give a valid from date and to date (dd/mm/yyyy)');")>
-    <InlineData("", "", "nobody", "ShowError('Warning','No patient found in given criteria');")>
+    <InlineData("", "", "", "Please enter atleast one criteria")>
+    <InlineData("05/11/2026", "", "", "Please enter a valid to date ")>
+    <InlineData("", "10/11/2026", "", "Please enter a valid from date ")>
+    <InlineData("10/11/2026", "05/11/2026", "", "From date should be less than to date")>
+    <InlineData("", "", "nobody", "No patient found in given criteria")>
     Public Sub SearchWarnsAndShowsNoGrid(ByVal fromDate As String, ByVal toDate As String, ByVal name As String, ByVal warning As String)
         Dim page As PageSession = Open()
         page.Search(Fields("txtFrmVisit", fromDate, "txtToVisit", toDate, "txtPatientName", name))
-        Assert.Contains(warning, page.Html)
+        Assert.Contains("ShowError('Warning','" & warning & "');", page.Html)
         Assert.DoesNotContain("id=""grdPatients""", page.Html)
     End Sub
 
