@@ -79,20 +79,16 @@ Partial Public Class FrontDesk_Admitted_Patient_List
         'Purpose        : search the patient based on the Key word 
         '--------------------------------------------------------------------------------------------
         Dim IBLL As New InPatientBLL
-        Dim PBLL As PatientBLL
         Dim SBLL As New SettingsBLL
         Dim SettingsDTO As New HospitalSettingsDto
         Dim sCriteria As String = ""
         Dim dt As New DataTable
         Dim genfun As New GenFunction
-        PBLL = New PatientBLL
         Dim bCheck As Boolean
         Dim dtFromDate As DateTime
         Dim dtToDate As DateTime
-        Dim wrdId As String
         bCheck = genfun.ConvertToDate(txtFrmVisit.Value, dtFromDate, "dd/MM/yyyy") Or txtFrmVisit.Value.Trim.Length = 0
         bCheck = (genfun.ConvertToDate(txtToVisit.Value, dtToDate, "dd/MM/yyyy") Or txtToVisit.Value.Trim.Length = 0) And bCheck
-        wrdId = cmbDoctor.Value
         Try
 
             SettingsDTO = SBLL.GetHospitalSettings()
@@ -182,7 +178,6 @@ Partial Public Class FrontDesk_Admitted_Patient_List
                 _grenscript.RunScript(Me, "ShowError('Warning','From date should be less than to date');", False)
                 Exit Sub
             End If
-            Dim colPidN As New DataColumn
             SettingsDTO = SBLL.GetHospitalSettings()
             dt = IBLL.GetInPatientListFrontDesk(sCriteria)
             If IsNothing(dt) Then
@@ -278,7 +273,6 @@ Partial Public Class FrontDesk_Admitted_Patient_List
             Dim SalutationBLL As New SalutationBLL
             Dim OrgBLL As New SettingsBLL
             Dim dt As DataTable
-            Dim patHistoryBLL As New PatientHistoryBLL
             Dim DocBLL As New DoctorBLL
             Dim SpecBLL As New SpecialityBLL
             Dim regbll As New RegistrationBLL
@@ -341,7 +335,6 @@ Partial Public Class FrontDesk_Admitted_Patient_List
             cmbSpeciality.DataBind()
             cmbSpeciality.Items.Insert(0, Litem)
 
-            dt = New DataTable
             dt = (New LabResultBLL).GetNursingStationList("", Session("HoCode").ToString)
             CmbNs.DataSource = dt
             CmbNs.DataTextField = "NSC_DESC"
